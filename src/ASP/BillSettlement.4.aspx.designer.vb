@@ -10,123 +10,6 @@ Namespace ASP
 Partial Public Class insurance_billsettlement_aspx
     Inherits Global.Insurance_BillSettlement
 
-    '''<summary>
-    '''dgLIInvoice control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents dgLIInvoice As Global.System.Web.UI.WebControls.DataGrid
-
-    '''<summary>
-    '''divLIInvoice control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents divLIInvoice As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
-    '''<summary>
-    '''trLIDetails control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents trLIDetails As Global.System.Web.UI.HtmlControls.HtmlTableRow
-
-    '''<summary>
-    '''TxtLIred control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents TxtLIred As Global.System.Web.UI.WebControls.TextBox
-
-    '''<summary>
-    '''Label1 control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents Label1 As Global.System.Web.UI.WebControls.Label
-
-    '''<summary>
-    '''divListInvoice control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents divListInvoice As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
-    '''<summary>
-    '''lblPaidAmount control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents lblPaidAmount As Global.System.Web.UI.WebControls.Label
-
-    '''<summary>
-    '''dgProcDetails control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents dgProcDetails As Global.System.Web.UI.WebControls.DataGrid
-
-    '''<summary>
-    '''txtTotalAmt control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtTotalAmt As Global.System.Web.UI.HtmlControls.HtmlInputText
-
-    '''<summary>
-    '''btnProcSave control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents btnProcSave As Global.System.Web.UI.WebControls.Button
-
-    '''<summary>
-    '''btnProcCancel control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents btnProcCancel As Global.System.Web.UI.WebControls.Button
-
-    '''<summary>
-    '''divMarking control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents divMarking As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
-    '''<summary>
-    '''Div_Table_Detl control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents Div_Table_Detl As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
     Public Sub __DataBinding__control109(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim item As DataGridItem
         Dim link As LinkButton = CType(sender, LinkButton)
@@ -351,7 +234,7 @@ Partial Public Class insurance_billsettlement_aspx
         div.TemplateControl = Me
         div.ID = "divListInvoice"
         CType(div, IAttributeAccessor).SetAttribute("class", "LGShadow LGBorder")
-        CType(div, IAttributeAccessor).SetAttribute("style", "position: fixed; top: 48%; bottom: 79%; left: -3%; right: 10%; display: none; width: 60%; position: absolute; border-radius: 5px; z-index: 1; margin: -12% 26%; cursor: pointer; display: block; background-color: rgb(247, 247, 247); border: 1")
+        CType(div, IAttributeAccessor).SetAttribute("style", "top: 48%; bottom: 79%; left: -3%; right: 10%; width: 60%; position: absolute; border-radius: 5px; z-index: 1; margin: -12% 26%; cursor: pointer; display: block; background-color: rgb(247, 247, 247); border: 1")
         Dim detailsRow, lockRow As HtmlTableRow
         Dim parser As IParserAccessor = div
         parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(43447, 773, True))

@@ -184,7 +184,6 @@ Partial Public Class insurance_billsettlement_aspx
         UpdatePanel1 = panel
         panel.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control11))
         panel.ID = "UpdatePanel1"
-        CType(panel, IAttributeAccessor).SetAttribute("style", "")
         __BuildControl__control140(panel.Triggers)
         Return panel
     End Function
@@ -273,7 +272,7 @@ Partial Public Class insurance_billsettlement_aspx
         div.TemplateControl = Me
         div.ID = "divViewSettlement"
         CType(div, IAttributeAccessor).SetAttribute("class", "LGBorder")
-        CType(div, IAttributeAccessor).SetAttribute("style", "display: none; width: 90%; position: absolute; box-sizing: border-box; border-radius: 5px; z-index: 1; cursor: pointer; display: block; background-color: rgb(247, 247, 247); enable-background: accumulate; border: 1px solid grey;top:10%;left:50%;margin-left:-45%")
+        CType(div, IAttributeAccessor).SetAttribute("style", "width: 90%; position: absolute; box-sizing: border-box; border-radius: 5px; z-index: 1; cursor: pointer; display: block; background-color: rgb(247, 247, 247); enable-background: accumulate; border: 1px solid grey;top:10%;left:50%;margin-left:-45%")
         Dim parser As IParserAccessor = div
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & vbCrLf & "                        <h2 style=""color: black; border-radius: 4px; text-shadow: none; font-size: 12px; width: 100%; padding: 8px; margin: 0px; box-sizing: border-box;"">" & vbCrLf & "                            "))
         Dim bannerCtl As Label = __BuildControllblBanner()

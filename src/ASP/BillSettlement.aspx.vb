@@ -341,11 +341,10 @@ Partial Class insurance_billsettlement_aspx
         __ctrl.TemplateControl = Me
         __ctrl.ID = "divRejection"
         __ctrl.Attributes("class") = "LGBorder"
-        ' When a CSS property repeats, the browser keeps the last value. This box therefore
-        ' renders with position absolute and display block, and the earlier fixed and none never
-        ' take effect. The string pieces join with no added spaces, so the break inside "z-index"
+        ' Each CSS property is given once: the box renders with position absolute and display
+        ' block. The string pieces join with no added spaces, so the break inside "z-index"
         ' is harmless.
-        __ctrl.Attributes("style") = "position: fixed; display: none; width: 80%; position: absolute; border-radius: 5px; z-ind" & _
+        __ctrl.Attributes("style") = "width: 80%; position: absolute; border-radius: 5px; z-ind" & _
             "ex: 1; margin: -33% 12%; cursor: pointer; display: block; background-color: rgb(247" & _
             ", 247, 247); border: 1"
 

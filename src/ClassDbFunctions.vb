@@ -1,0 +1,22 @@
+Imports Cylaza.Mediware.CAS.Core
+Imports Cylaza.Mediware.CAS.Domain
+
+''' <summary>
+''' Formats that depend on the hospital settings.
+''' </summary>
+Public Class ClassDbFunctions
+
+    ''' <summary>
+    ''' The grouped amount format for the hospital's decimals, e.g. "#,##0.00". When the settings
+    ''' cannot be read, erstring gets the message and the result is empty.
+    ''' </summary>
+    Public Function FormatDecimal(ByRef erstring As String) As String
+        Try
+            Dim hospital As HospitalDto = New HospitalBLL().Retrieve(New Criteria()).First()
+            Return "#,##" & InsuranceBLL.AmountFormat(hospital.HospitalDecimal)
+        Catch ex As Exception
+            erstring = ex.Message
+            Return ""
+        End Try
+    End Function
+End Class
