@@ -14,7 +14,7 @@ if [ ! -d "$run/mysql" ]; then
 fi
 if ! mariadb-admin --no-defaults --socket="$run/mysql.sock" ping >/dev/null 2>&1; then
   mariadbd --no-defaults --user=root --datadir="$run/mysql" --socket="$run/mysql.sock" --pid-file="$run/mysql.pid" \
-    --bind-address=127.0.0.1 --port=$DBPORT --log-error="$run/mariadb.log" &
+    --bind-address=127.0.0.1 --port=$DBPORT --log-error="$run/mariadb.log" >>"$run/mariadb.log" 2>&1 &
   for _ in $(seq 60); do mariadb-admin --no-defaults --socket="$run/mysql.sock" ping >/dev/null 2>&1 && break; sleep 0.5; done
 fi
 sql() { mariadb --no-defaults --socket="$run/mysql.sock" -u root "$@"; }

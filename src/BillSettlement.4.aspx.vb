@@ -38,7 +38,7 @@ Partial Class Insurance_BillSettlement
         dtView.Columns.Add("Bill#")
         dtView.Columns.Add("Bill Date")
         dtView.Columns.Add("Paid Amt")
-        dtView.Columns.Add("Rejn. Amt")
+        dtView.Columns.Add("Rejn Amt")
         dtView.Columns.Add("Extra Amt")
         dtView.Columns.Add("Claim ID")
         dtView.Columns.Add("Remarks")

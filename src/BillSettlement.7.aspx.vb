@@ -130,7 +130,7 @@ Partial Class Insurance_BillSettlement
         txtDiscount.Text = ""
         txtRejctionAmt.InnerText = ""
         txtExtraAmt.InnerText = ""
-        txtBalanceAmt.Text = ""
+        txtBalanceAmt.Text = txtBalance.InnerText
         txtRemarks.Text = ""
         hidModSlno.Value = ""
         hidModule.Value = ""

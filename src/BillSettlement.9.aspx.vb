@@ -19,6 +19,14 @@ Partial Class Insurance_BillSettlement
         Return _pageText
     End Function
 
+    ''' <summary>
+    ''' Mono indents the closing tag of a multi-line TextBox with a tab, which the browser posts
+    ''' back as the box's text; a writer with no indent string keeps the remarks box empty.
+    ''' </summary>
+    Protected Overrides Function CreateHtmlTextWriter(ByVal tw As TextWriter) As HtmlTextWriter
+        Return New HtmlTextWriter(tw, "")
+    End Function
+
     Protected Shadows Function CreateResourceBasedLiteralControl(ByVal offset As Integer, ByVal size As Integer, ByVal fAsciiOnly As Boolean) As LiteralControl
         Return New LiteralControl(CStr(ReadStringResource()).Substring(offset, size))
     End Function
