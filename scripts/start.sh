@@ -7,7 +7,6 @@ top=$(cd "$(dirname "$0")/.." && pwd)
 run=$top/.run
 DBPORT=3307 FCGIPORT=9001 WEBPORT=${WEBPORT:-8080}
 mkdir -p "$run"
-export MONO_IOMAP=all
 
 if [ ! -d "$run/mysql" ]; then
   mariadb-install-db --no-defaults --user=root --datadir="$run/mysql" --auth-root-authentication-method=socket >"$run/mariadb-install.log" 2>&1
