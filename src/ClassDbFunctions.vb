@@ -1,4 +1,3 @@
-Imports Cylaza.Mediware.CAS.Core
 Imports Cylaza.Mediware.CAS.Domain
 
 ''' <summary>
@@ -12,8 +11,7 @@ Public Class ClassDbFunctions
     ''' </summary>
     Public Function FormatDecimal(ByRef erstring As String) As String
         Try
-            Dim hospital As HospitalDto = New HospitalBLL().Retrieve(New Criteria()).First()
-            Return "#,##" & InsuranceBLL.AmountFormat(hospital.HospitalDecimal)
+            Return "#,##" & New InsuranceBLL().FormatDecimal()
         Catch ex As Exception
             erstring = ex.Message
             Return ""

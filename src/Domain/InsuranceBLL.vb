@@ -21,12 +21,9 @@ Namespace Cylaza.Mediware.CAS.Domain
         Private Const OverPaid As String = "Paid amount should be less than or equal to receipt balance amount"
 
         ''' <summary>"0" followed by the hospital's decimals, e.g. "0.00".</summary>
-        Friend Shared Function AmountFormat(ByVal decimals As Integer) As String
-            Return If(decimals > 0, "0." & New String("0"c, decimals), "0")
-        End Function
-
         Public Function FormatDecimal() As String
-            Return AmountFormat(CInt(Db.Scalar("SELECT hs_decimal FROM hospital_setting ORDER BY hs_id LIMIT 1")))
+            Dim decimals As Integer = New HospitalBLL().Retrieve(New Criteria()).First().HospitalDecimal
+            Return If(decimals > 0, "0." & New String("0"c, decimals), "0")
         End Function
 
         ''' <summary>A bill number as stored: "OPC/000123" or "123" gives "000123".</summary>
