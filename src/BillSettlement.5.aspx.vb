@@ -326,7 +326,7 @@ Partial Class Insurance_BillSettlement
             ReceiptbilllDetails.RecieptDate = ReceiptDt
             ReceiptbilllDetails.RecieptSlno = Slno
             ReceiptbilllDetails.RejectedAmount = RejAmt
-            ReceiptbilllDetails.Remarks = txtRemarks.Text.Replace("'", "''")
+            ReceiptbilllDetails.Remarks = txtRemarks.Text
             ReceiptbilllDetails.WriteOff = 0
             ReceiptbilllDetails.UserCode = Session("uId")
             ReceiptbilllDetails.TDSAmount = 0

@@ -188,11 +188,11 @@ Partial Class Insurance_BillSettlement
                     hdnCredit.Value = Format(rcnamt + rcnextamt, hdnDecimal.Value)
                     txtWriteoff.Text = Format(rcndispute, hdnDecimal.Value)
                     txtDiscount.Text = Format(rdndiscount, hdnDecimal.Value)
-                    txtRejctionAmt.InnerText = Format(rcnextamt, hdnDecimal.Value)
-                    ' RCN_EXTAMT fills the rejection box and hidExtraAmt, while RCN_PENDAMT fills
-                    ' the extra and balance boxes and hidRejAmt; keep these pairings together when
-                    ' changing any one of them.
-                    txtExtraAmt.InnerText = Format(rcnpendamt, hdnDecimal.Value)
+                    txtRejctionAmt.InnerText = Format(rcnpendamt, hdnDecimal.Value)
+                    ' RCN_PENDAMT fills the rejection and balance boxes and hidRejAmt, while
+                    ' RCN_EXTAMT fills the extra box and hidExtraAmt; the save sends these boxes
+                    ' back as the rejected and extra amounts.
+                    txtExtraAmt.InnerText = Format(rcnextamt, hdnDecimal.Value)
                     txtBalance.InnerText = Format(rcnpendamt, hdnDecimal.Value)
                     ' In edit mode write-off and discount show the saved values and cannot be
                     ' changed.

@@ -137,9 +137,8 @@ Partial Class Insurance_BillSettlement
                     Exit Sub
                 End If
             End If
-
-
-        ElseIf hidAction.Value = "E" Then
+        End If
+        If hidAction.Value = "E" Then
             If Val(txtBalanceAmt.Text) > 0 Then
                 If Val(hdnPaidAmount.Value) > Val(txtBalanceAmt.Text) Then
                     txtPaidAmt.Focus()
@@ -159,6 +158,9 @@ Partial Class Insurance_BillSettlement
                     Exit Sub
                 End If
             End If
+        End If
+        ' The amounts are worked out after the cap check of either mode, add or edit.
+        If hidAction.Value = "A" OrElse hidAction.Value = "E" Then
             ' Worked example with credit 1000: paid 1200 gives extra 200 and everything else 0.
             ' Paid 800 gives balance 200 and rejection 200. Paid 1000 gives all zeros.
             If Val(hdnPaidAmount.Value) > Val(txtCredit.InnerText) Then

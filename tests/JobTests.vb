@@ -101,11 +101,11 @@ Public Class JobTests
 
     <Fact>
     Public Sub Job08_SaveSettlement_StoresRowAndLowersReceiptBalance()
-        Dim page As PageClient = WithPaid(WithInvoice("101", "201"), "800").Post("btnSave", "txtRejctioncat", "TAR", "txtInsuClaimId", "CL9")
+        Dim page As PageClient = WithPaid(WithInvoice("101", "201"), "800").Post("btnSave", "txtRejctioncat", "TAR", "txtInsuClaimId", "CL9", "txtRemarks", "Part paid, see O'Neil")
         Assert.Equal({"Info: Updated Successfully"}, page.Messages())
         Assert.Equal("700.00", page.Value("txtBalanceAmt"))
-        Assert.Equal("1|OPC|1|800.00|0.00|200.00|TAR|CL9|P|ADMIN",
-                     TestDb.Row("SELECT rcc_slno, module, bmc_slno, rcn_amount, rcn_extamt, rcn_pendamt, rjc_code, rcc_claimno, claim_status, us_code FROM settlement WHERE rcn_sl > 2"))
+        Assert.Equal("1|OPC|1|800.00|0.00|200.00|TAR|CL9|P|ADMIN|Part paid, see O'Neil",
+                     TestDb.Row("SELECT rcc_slno, module, bmc_slno, rcn_amount, rcn_extamt, rcn_pendamt, rjc_code, rcc_claimno, claim_status, us_code, rcc_remarks FROM settlement WHERE rcn_sl > 2"))
         Assert.Equal("700.00|N", TestDb.Row("SELECT rcc_balance, rcc_finish FROM receipt WHERE rcc_slno = 1"))
         Assert.Null(TestDb.Row("SELECT * FROM bill_lock"))
     End Sub
@@ -128,16 +128,21 @@ Public Class JobTests
     <Fact>
     Public Sub Job11_OpenSavedSettlementForEditing()
         Dim page As PageClient = OpenPage(EditQuery)
-        Assert.Equal({"2026/000106", "OPC/000206", "300.00", "500.00", "CL2", "DOC", "Part paid"},
-                     {page.Value("txtRecNo"), page.Value("txtInvNo"), page.Value("txtPaidAmt"), page.Text("txtCredit"), page.Value("txtInsuClaimId"), page.Value("txtRejctioncat"), page.Fields("txtRemarks")})
+        Assert.Equal({"2026/000106", "OPC/000206", "300.00", "500.00", "200.00", "0.00", "CL2", "DOC", "Part paid"},
+                     {page.Value("txtRecNo"), page.Value("txtInvNo"), page.Value("txtPaidAmt"), page.Text("txtCredit"), page.Text("txtRejctionAmt"), page.Text("txtExtraAmt"),
+                      page.Value("txtInsuClaimId"), page.Value("txtRejctioncat"), page.Fields("txtRemarks")})
         Assert.True(page.Has("btnEdit") AndAlso page.Has("btnAdd") AndAlso page.Has("btnDelete"))
         Assert.False(page.Has("btnSave"))
     End Sub
 
     <Fact>
-    Public Sub Job12_EditSettlement_MovesReceiptBalanceByTheDifference()
+    Public Sub Job12_EditSettlement_KeepsUnchangedAmountsAndMovesReceiptBalanceByTheDifference()
         Dim page As PageClient = OpenPage(EditQuery).Post("btnEdit")
         Assert.Equal("1000.00", page.Value("txtBalanceAmt"))
+        page.Post("btnSave", "txtRejctioncat", "DOC", "txtRemarks", "Checked")
+        Assert.Equal({"Warning: Data updated successfully"}, page.Messages())
+        Assert.Equal("300.00|0.00|200.00|Checked", TestDb.Row("SELECT rcn_amount, rcn_extamt, rcn_pendamt, rcc_remarks FROM settlement WHERE rcn_sl = 2"))
+        page = OpenPage(EditQuery).Post("btnEdit")
         WithPaid(page, "400").Post("btnSave", "txtRejctioncat", "TAR")
         Assert.Equal({"Warning: Data updated successfully"}, page.Messages())
         Assert.Equal("400.00|0.00|100.00|TAR", TestDb.Row("SELECT rcn_amount, rcn_extamt, rcn_pendamt, rjc_code FROM settlement WHERE rcn_sl = 2"))
@@ -150,10 +155,12 @@ Public Class JobTests
         Assert.Equal("700.00", page.Value("txtBalanceAmt"))
         page.Post("btnCheckInvoice", "txtInvNo", "205")
         Assert.Equal("500.00", page.Text("txtCredit"))
-        WithPaid(page, "500").Post("btnSave")
+        WithPaid(page, "300")
+        Assert.Equal({"200.00", "200.00", "0.00"}, {page.Text("txtRejctionAmt"), page.Text("txtBalance"), page.Text("txtExtraAmt")})
+        page.Post("btnSave", "txtRejctioncat", "TAR")
         Assert.Equal({"Warning: Data updated successfully"}, page.Messages())
-        Assert.Equal("7|BIL|5|500.00|F", TestDb.Row("SELECT rcc_slno, module, bmc_slno, rcn_amount, claim_status FROM settlement WHERE rcn_sl > 2"))
-        Assert.Equal("200.00|N", TestDb.Row("SELECT rcc_balance, rcc_finish FROM receipt WHERE rcc_slno = 7"))
+        Assert.Equal("7|BIL|5|300.00|200.00|P", TestDb.Row("SELECT rcc_slno, module, bmc_slno, rcn_amount, rcn_pendamt, claim_status FROM settlement WHERE rcn_sl > 2"))
+        Assert.Equal("400.00|N", TestDb.Row("SELECT rcc_balance, rcc_finish FROM receipt WHERE rcc_slno = 7"))
     End Sub
 
     <Fact>
