@@ -159,8 +159,10 @@ Partial Class Insurance_BillSettlement
                 End If
             End If
         End If
-        ' The amounts are worked out after the cap check of either mode, add or edit.
+        ' The amounts are worked out after the cap check of either mode, add or edit, without
+        ' commas, as in the blank-mode branch below: the save reads them back with Val.
         If hidAction.Value = "A" OrElse hidAction.Value = "E" Then
+            formatString = Replace(formatString, ",", "")
             ' Worked example with credit 1000: paid 1200 gives extra 200 and everything else 0.
             ' Paid 800 gives balance 200 and rejection 200. Paid 1000 gives all zeros.
             If Val(hdnPaidAmount.Value) > Val(txtCredit.InnerText) Then

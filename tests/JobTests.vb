@@ -137,29 +137,32 @@ Public Class JobTests
 
     <Fact>
     Public Sub Job12_EditSettlement_KeepsUnchangedAmountsAndMovesReceiptBalanceByTheDifference()
+        TestDb.Execute("UPDATE receipt SET cash = 2000, rcc_balance = 1700 WHERE rcc_slno = 7")
         Dim page As PageClient = OpenPage(EditQuery).Post("btnEdit")
-        Assert.Equal("1000.00", page.Value("txtBalanceAmt"))
+        Assert.Equal("2000.00", page.Value("txtBalanceAmt"))
         page.Post("btnSave", "txtRejctioncat", "DOC", "txtRemarks", "Checked")
         Assert.Equal({"Warning: Data updated successfully"}, page.Messages())
         Assert.Equal("300.00|0.00|200.00|Checked", TestDb.Row("SELECT rcn_amount, rcn_extamt, rcn_pendamt, rcc_remarks FROM settlement WHERE rcn_sl = 2"))
-        page = OpenPage(EditQuery).Post("btnEdit")
-        WithPaid(page, "400").Post("btnSave", "txtRejctioncat", "TAR")
+        page = WithPaid(OpenPage(EditQuery).Post("btnEdit"), "1600")
+        Assert.Equal({"1100.00", "0.00"}, {page.Text("txtExtraAmt"), page.Text("txtRejctionAmt")})
+        page.Post("btnSave")
         Assert.Equal({"Warning: Data updated successfully"}, page.Messages())
-        Assert.Equal("400.00|0.00|100.00|TAR", TestDb.Row("SELECT rcn_amount, rcn_extamt, rcn_pendamt, rjc_code FROM settlement WHERE rcn_sl = 2"))
-        Assert.Equal("600.00", TestDb.Row("SELECT rcc_balance FROM receipt WHERE rcc_slno = 7"))
+        Assert.Equal("500.00|1100.00|0.00", TestDb.Row("SELECT rcn_amount, rcn_extamt, rcn_pendamt FROM settlement WHERE rcn_sl = 2"))
+        Assert.Equal("400.00", TestDb.Row("SELECT rcc_balance FROM receipt WHERE rcc_slno = 7"))
     End Sub
 
     <Fact>
     Public Sub Job13_AddAnotherInvoiceInEditMode()
+        TestDb.Execute("UPDATE bill SET bm_amount = 1500 WHERE bmc_slno = 5")
         Dim page As PageClient = OpenPage(EditQuery).Post("btnAdd")
         Assert.Equal("700.00", page.Value("txtBalanceAmt"))
         page.Post("btnCheckInvoice", "txtInvNo", "205")
-        Assert.Equal("500.00", page.Text("txtCredit"))
+        Assert.Equal("1500.00", page.Text("txtCredit"))
         WithPaid(page, "300")
-        Assert.Equal({"200.00", "200.00", "0.00"}, {page.Text("txtRejctionAmt"), page.Text("txtBalance"), page.Text("txtExtraAmt")})
+        Assert.Equal({"1200.00", "1200.00", "0.00"}, {page.Text("txtRejctionAmt"), page.Text("txtBalance"), page.Text("txtExtraAmt")})
         page.Post("btnSave", "txtRejctioncat", "TAR")
         Assert.Equal({"Warning: Data updated successfully"}, page.Messages())
-        Assert.Equal("7|BIL|5|300.00|200.00|P", TestDb.Row("SELECT rcc_slno, module, bmc_slno, rcn_amount, rcn_pendamt, claim_status FROM settlement WHERE rcn_sl > 2"))
+        Assert.Equal("7|BIL|5|300.00|1200.00|P", TestDb.Row("SELECT rcc_slno, module, bmc_slno, rcn_amount, rcn_pendamt, claim_status FROM settlement WHERE rcn_sl > 2"))
         Assert.Equal("400.00|N", TestDb.Row("SELECT rcc_balance, rcc_finish FROM receipt WHERE rcc_slno = 7"))
     End Sub
 
