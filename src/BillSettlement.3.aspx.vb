@@ -229,7 +229,7 @@ Partial Public Class Insurance_BillSettlement
                 If Not DD = 0 Then
                     txtChequeDD.InnerText = Format(DD, hdnDecimal.Value)
                 Else
-                    lblCheCaBank.Text = "Cheque No"
+                    If chequeAmt <> 0 Then lblCheCaBank.Text = "Cheque No"
                     txtChequeDD.InnerText = Format(0, hdnDecimal.Value)
                 End If
                 hidFinish.Value = rcfinsh

@@ -77,7 +77,7 @@ Partial Class Insurance_BillSettlement
                 ' A null Modules value becomes "0", which matches none of the codes below and is
                 ' shown as it is.
                 Modules = IIf(IsDBNull(ds.Rows(i).Item("Modules")), 0, ds.Rows(i).Item("Modules"))
-                Dim billDate As String
+                Dim billDate As String = ""
                 If Not IsDBNull(ds.Rows(i).Item("Billdate")) Then
                     billDate = Format(ds.Rows(i).Item("Billdate"), "dd/MM/yyyy")
                 End If

@@ -131,6 +131,7 @@ Partial Class Insurance_BillSettlement
                 End If
                 Dim dtBackup As New DataTable
                 dtBackup = InsuranceBLL.BackupReceiptDetails(smod, slocCode, "S")
+                Lockcount = 0
                 If dtBackup.Rows.Count > 0 Then
                     Lockcount = Val(IIf(IsDBNull(dtBackup.Rows(0)("LockCount")), 0, dtBackup.Rows(0)("LockCount")))
                 End If
@@ -269,7 +270,7 @@ Partial Class Insurance_BillSettlement
                 If IsDBNull(dt1.Rows(0)("Bmd_Date")) = False Then
                     BmDate = dt1.Rows(0)("Bmd_Date")
                 Else
-                    BmDate = "NULL"
+                    BmDate = Nothing
                 End If
 
             Else
@@ -287,7 +288,7 @@ Partial Class Insurance_BillSettlement
                 If IsDBNull(dt.Rows(0)("Rcd_Date")) = False Then
                     ReceiptDt = dt.Rows(0)("Rcd_Date")
                 Else
-                    ReceiptDt = "NULL"
+                    ReceiptDt = Nothing
                 End If
             End If
 
@@ -342,7 +343,7 @@ Partial Class Insurance_BillSettlement
                 BalAmt = objResult
             Else
                 If (TypeOf objResult Is String) Then
-                    RunScript("ShowError('Warning','" & objResult & "');", False)
+                    RunScript("ShowError('Warning','" & HttpUtility.JavaScriptStringEncode(objResult) & "');", False)
                     RunScript("SetDecimal();", False)
                     txtPaidAmt.Focus()
                     Exit Sub

@@ -42,6 +42,10 @@ Partial Class Insurance_BillSettlement
         Call BindRejectionCategory("F", "P", "")
         If txtRecNo.Text = "" Then
             txtRecNo.Focus()
+            divViewSettlement.Visible = False
+            divSearchInvoice.Visible = False
+            divdialogoverlay.Visible = False
+            divMarking.Visible = False
             Exit Sub
         End If
         Dim tb As New DataTable
@@ -119,6 +123,7 @@ Partial Class Insurance_BillSettlement
                 Dim DtMulMod As DataTable = InsuranceBLL.CheckMultipleBatch(hidRccSlno.Value, "CE", hidModSlno.Value, hidModule.Value, txtInvNo.Text.PadLeft(6, "0"c).Trim, "")
                 If DtMulMod.Rows.Count > 0 Then
                     Call RunScript("ShowError('Warning','Invoice already processed against above receipt #');", False)
+                    Exit Sub
                 End If
 
                 CustCode = InsuranceBLL.GetCustomerSettlement(hidRccSlno.Value, "F")

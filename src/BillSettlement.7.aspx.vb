@@ -183,7 +183,7 @@ Partial Class Insurance_BillSettlement
                 If dtVal.Rows.Count > 0 Then
                     UserCode = IIf(IsDBNull(dtVal.Rows(0)("Us_Code")), "", dtVal.Rows(0)("Us_Code"))
                     If IsDBNull(dtVal.Rows(0)("Rcd_Entereddate")) = False Then
-                        editdate = Format(dtVal.Rows(0)("Rcd_Entereddate"), "dd/MM/yyyy hh:mm:ss tt")
+                        editdate = CDate(dtVal.Rows(0)("Rcd_Entereddate"))
                     Else
                         editdate = Nothing
                     End If
@@ -226,7 +226,7 @@ Partial Class Insurance_BillSettlement
             Dim result As Object
             result = InsuranceBLL.UpdateBillFinalDetails(bllDto, "E")
             If TypeOf (result) Is String Then
-                RunScript(" ShowError('Warning','" & result & "');", False)
+                RunScript(" ShowError('Warning','" & HttpUtility.JavaScriptStringEncode(result) & "');", False)
                 Exit Sub
             ElseIf TypeOf (result) Is Boolean Then
                 btnDelete.Visible = False
@@ -321,7 +321,7 @@ Partial Class Insurance_BillSettlement
             bllDto.rejreason = txtRejctionDescr.Value
             bllDto.RecieptSlno = hidRccSlno.Value
             bllDto.Modules = hidModule.Value
-            bllDto.RecieptSlno = hidModSlno.Value
+            bllDto.hidModSlNo = hidModSlno.Value
             bllDto.Rcn_Sl = hidRccSlno.Value
             bllDto.RejectedAmount = txtRejctionAmt.InnerText
             bllDto.hidDiscount = CDbl(hidDiscount.Value)
@@ -344,7 +344,7 @@ Partial Class Insurance_BillSettlement
             Dim result As Object
             result = InsuranceBLL.UpdateBillFinalDetails(bllDto, "A")
             If TypeOf (result) Is String Then
-                RunScript(" ShowError('Warning','" & result & "');", False)
+                RunScript(" ShowError('Warning','" & HttpUtility.JavaScriptStringEncode(result) & "');", False)
                 Exit Sub
             ElseIf TypeOf (result) Is Boolean Then
                 RunScript(" ShowError('Warning','Data updated successfully');", False)
@@ -409,7 +409,7 @@ Partial Class Insurance_BillSettlement
             Dim result As Object
             result = InsuranceBLL.UpdateBillFinalDetails(bllDto, "D")
             If TypeOf (result) Is String Then
-                RunScript("ShowError('Warning','" & result & "')", False)
+                RunScript("ShowError('Warning','" & HttpUtility.JavaScriptStringEncode(result) & "')", False)
                 Exit Sub
             ElseIf TypeOf (result) Is Boolean Then
                 Dim val As Boolean

@@ -121,8 +121,9 @@ Public Class JobTests
 
     <Fact>
     Public Sub Job10_ClearEntry()
-        Dim page As PageClient = WithInvoice("101", "201").Post("btnCancel")
+        Dim page As PageClient = WithInvoice("101", "201").Post("", "btnInvSearch.x", "1", "btnInvSearch.y", "1").Post("btnCancel")
         Assert.Equal({"", "", ""}, {page.Value("txtRecNo"), page.Value("txtInvNo"), page.Text("txtCustomer")})
+        Assert.False(page.Has("divSearchInvoice"))
     End Sub
 
     <Fact>

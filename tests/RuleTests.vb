@@ -27,7 +27,10 @@ Public Class RuleTests
         Assert.Equal({"Warning: No such invoice found"}, JobTests.WithInvoice("101", "999").Messages())
         Assert.Equal({"Warning: No such invoice found"}, JobTests.WithInvoice("101", "204").Messages())
         Assert.Equal({"Warning: Amount fully settled"}, JobTests.WithInvoice("101", "203").Messages())
-        Assert.Equal({"Warning: Invoice already processed against above receipt #"}, JobTests.WithInvoice("106", "206").Messages())
+        Dim processed As PageClient = JobTests.WithInvoice("106", "206")
+        Assert.Equal({"Warning: Invoice already processed against above receipt #"}, processed.Messages())
+        Assert.Equal("", processed.Text("txtCredit"))
+        Assert.Null(TestDb.Row("SELECT * FROM bill_lock"))
     End Sub
 
     <Fact>

@@ -250,7 +250,7 @@ Namespace Cylaza.Mediware.CAS.Domain
         End Function
 
         ''' <summary>
-        ''' Edit-mode saves. "A": a new settlement on the receipt dto.Rcn_Sl for the bill
+        ''' Edit-mode saves. "A": a new settlement on the receipt dto.RecieptSlno for the bill
         ''' dto.BillSLNO. "E": settlement dto.Rcn_Sl takes the new amounts, and the receipt balance
         ''' moves by the difference from the old paid amount dto.hidPaidamt. "D": settlement
         ''' dto.Rcn_Sl is cancelled with dto.Remarks and its paid amount goes back to the receipt.
@@ -258,7 +258,7 @@ Namespace Cylaza.Mediware.CAS.Domain
         ''' </summary>
         Public Function UpdateBillFinalDetails(ByVal dto As ReceiptBillDetailsDto, ByVal mode As String) As Object
             If mode = "A" Then
-                Dim result As Object = AddSettlement(dto.Rcn_Sl, dto, 0D)
+                Dim result As Object = AddSettlement(dto.RecieptSlno, dto, 0D)
                 Return If(TypeOf result Is String, result, True)
             End If
             Using connection As MySqlConnection = Db.Open(), transaction As MySqlTransaction = connection.BeginTransaction()
