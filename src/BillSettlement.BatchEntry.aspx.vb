@@ -31,16 +31,16 @@ Partial Public Class Insurance_BillSettlement
                 Dim rccslno As String = Request.QueryString("Rcc_slNo")
                 rcnslno = Request.QueryString("rcnslno")
                 Dim modslno As String = Request.QueryString("modslno")
-                Dim module1 As String = Request.QueryString("module")
+                Dim moduleCode As String = Request.QueryString("module")
                 hidRccSlno.Value = rccslno
                 hidrcnSL.Value = rcnslno
                 hidRcNo.Value = recno
                 txtRecNo.Text = recno
                 CheckBatchEntry()
                 hidnInvNo.Value = invNo
-                hidModule.Value = module1
+                hidModule.Value = moduleCode
                 hidModSlno.Value = modslno
-                txtInvNo.Text = module1 + "/" + invNo
+                txtInvNo.Text = moduleCode + "/" + invNo
                 CheckInvoiceEntry()
                 btnInvSearch.Visible = False
                 imgViewrej.Visible = False
@@ -142,7 +142,7 @@ Partial Public Class Insurance_BillSettlement
     End Sub
 
     Public Sub CheckBatchEntry()
-        Dim BalnceAmt As Double
+        Dim BalanceAmt As Double
         Dim RefNo As String
         Dim Finish As Double
         Dim Cashamt As Double
@@ -153,7 +153,7 @@ Partial Public Class Insurance_BillSettlement
         Dim BankAmt As Double
         Dim ds As New DataTable
         Dim rcslno As String
-        Dim rcfinsh As String
+        Dim rcfinish As String
         Dim Bal As Double
         Dim GrandTotalAmt As Double
         If txtRecNo.Text = "" Then
@@ -175,7 +175,7 @@ Partial Public Class Insurance_BillSettlement
             End If
 
             If ds.Rows.Count > 0 Then
-                BalnceAmt = IIf(IsDBNull(ds.Rows(0).Item("Balance")) = True, 0, Val(ds.Rows(0).Item("Balance")))
+                BalanceAmt = IIf(IsDBNull(ds.Rows(0).Item("Balance")) = True, 0, Val(ds.Rows(0).Item("Balance")))
                 ChequeDD = IIf(IsDBNull(ds.Rows(0).Item("Rcc_Chqddno")) = True, "", ds.Rows(0).Item("Rcc_Chqddno"))
                 RefNo = IIf(IsDBNull(ds.Rows(0).Item("bankNo")) = True, "", ds.Rows(0).Item("bankNo"))
                 GrandTotalAmt = IIf(IsDBNull(ds.Rows(0).Item("Amount")) = True, 0, Val(ds.Rows(0).Item("Amount")))
@@ -185,7 +185,7 @@ Partial Public Class Insurance_BillSettlement
                 DD = IIf(IsDBNull(ds.Rows(0).Item("DD")) = True, 0, Val(ds.Rows(0).Item("DD")))
                 BankAmt = IIf(IsDBNull(ds.Rows(0).Item("bank")) = True, 0, Val(ds.Rows(0).Item("bank")))
                 rcslno = IIf(IsDBNull(ds.Rows(0).Item("Rcc_Slno")) = True, "", ds.Rows(0).Item("Rcc_Slno"))
-                rcfinsh = IIf(IsDBNull(ds.Rows(0).Item("Rcc_Finish")) = True, "", ds.Rows(0).Item("Rcc_Finish"))
+                rcfinish = IIf(IsDBNull(ds.Rows(0).Item("Rcc_Finish")) = True, "", ds.Rows(0).Item("Rcc_Finish"))
                 txtCustomer.InnerText = IIf(IsDBNull(ds.Rows(0).Item("Cuc_Name")) = True, "", ds.Rows(0).Item("Cuc_Name"))
                 hidOldBatch.Value = IIf(IsDBNull(ds.Rows(0).Item("Rcc_Finyear")) = True, "", ds.Rows(0).Item("Rcc_Finyear")) & "/" & IIf(IsDBNull(ds.Rows(0).Item("Rc_No")) = True, "", ds.Rows(0).Item("Rc_No"))
                 txtRecNo.Text = hidOldBatch.Value
@@ -232,10 +232,10 @@ Partial Public Class Insurance_BillSettlement
                     If chequeAmt <> 0 Then lblCheCaBank.Text = "Cheque No"
                     txtChequeDD.InnerText = Format(0, hdnDecimal.Value)
                 End If
-                hidFinish.Value = rcfinsh
+                hidFinish.Value = rcfinish
                 hidRccSlno.Value = rcslno
                 If EdMode <> "E" Then
-                    If rcfinsh = "Y" Then
+                    If rcfinish = "Y" Then
                         txtRecNo.Focus()
                         Me.RunScript("ShowError('Warning','Settlement finished receipt');", False)
                         Me.RunScript("SetDecimal();", False)
@@ -251,7 +251,7 @@ Partial Public Class Insurance_BillSettlement
                         Me.RunScript("SetDecimal();", False)
                         Exit Sub
                     End If
-                    If Val(BalnceAmt) <= 0 Then '*** If not finished in first batch
+                    If Val(BalanceAmt) <= 0 Then '*** If not finished in first batch
                         ds = InsuranceBLL.CheckMultipleBatch(rcslno, "EB", "", "", "", "")
                         If ds.Rows.Count > 0 Then
                             Bal = IIf(IsDBNull(ds.Rows(0).Item("Balance")) = True, 0, ds.Rows(0).Item("Balance")) 'collection balance
@@ -263,15 +263,15 @@ Partial Public Class Insurance_BillSettlement
                         Else
                             Bal = GrandTotalAmt
                         End If
-                        BalnceAmt = Bal
+                        BalanceAmt = Bal
                     End If
-                    If BalnceAmt = 0 Then
+                    If BalanceAmt = 0 Then
                         txtRecNo.Focus()
                         Me.RunScript("ShowError('Warning','Balance total found zero');", False)
                         Me.RunScript("SetDecimal();", False)
                         Exit Sub
                     End If
-                    InsuranceBLL.UpdateCollectnBalnc(BalnceAmt, rcslno)
+                    InsuranceBLL.UpdateCollectnBalnc(BalanceAmt, rcslno)
                     imgViewrej.Enabled = True
                 End If
             Else
@@ -290,7 +290,7 @@ Partial Public Class Insurance_BillSettlement
         End Try
         txtChequeDD.InnerText = ChequeDD
         txtReceiptAmt.InnerText = Format(GrandTotalAmt, hdnDecimal.Value)
-        txtBalanceAmt.Text = Format(BalnceAmt, hdnDecimal.Value)
+        txtBalanceAmt.Text = Format(BalanceAmt, hdnDecimal.Value)
         txtInvNo.Focus()
         hidFocusElement.Value = "txtInvNo"
     End Sub

@@ -18,7 +18,7 @@ Partial Class Insurance_BillSettlement
             Dim total As Double
             Dim balnc As Double
             Dim coll As Double
-            Dim dscharge As String
+            Dim finish As String
             Dim cheamount As Double
             Dim rccslno As String
             rccslno = hdnBatchSlno.Value
@@ -28,10 +28,10 @@ Partial Class Insurance_BillSettlement
                 dtVal = InsuranceBLL.BatchDetails(hdnBatchSlno.Value, "Sa")
                 If dtVal.Rows.Count > 0 Then
                     total = IIf(IsDBNull(dtVal.Rows(0)("Balance")), 0, Val(dtVal.Rows(0)("Balance")))
-                    dscharge = IIf(IsDBNull(dtVal.Rows(0)("Rcc_Finish")), "", dtVal.Rows(0)("Rcc_Finish"))
+                    finish = IIf(IsDBNull(dtVal.Rows(0)("Rcc_Finish")), "", dtVal.Rows(0)("Rcc_Finish"))
                     cheamount = IIf(IsDBNull(dtVal.Rows(0)("cheAmount")), 0, Val(dtVal.Rows(0)("cheAmount")))
                     rccslno = IIf(IsDBNull(dtVal.Rows(0)("Rcc_Slno")), "", dtVal.Rows(0)("Rcc_Slno"))
-                    If dscharge = "Y" Then
+                    If finish = "Y" Then
                         RunScript("ShowError('Warning','Settlement finished batch');", False)
                         Exit Sub
                     Else
@@ -258,20 +258,20 @@ Partial Class Insurance_BillSettlement
 
             End If
             Dim Bmcslno As String
-            Dim ReceiptNo As String
+            Dim BillNo As String
             Dim invDate As Date
             Dim Patno As String
             Dim PatName As String
-            Dim Countercd As String
+            Dim OuCode As String
             Dim CustCode As String
             dsDataGrid = InsuranceBLL.Billdata(hidModule.Value, hidModSlno.Value, Cn_Code)
             If dsDataGrid.Rows.Count > 0 Then
                 Bmcslno = IIf(IsDBNull(dsDataGrid.Rows(0)("Bmc_Slno")), "", dsDataGrid.Rows(0)("Bmc_Slno"))
-                Countercd = IIf(IsDBNull(dsDataGrid.Rows(0)("Ou_Code")), "", dsDataGrid.Rows(0)("Ou_Code"))
+                OuCode = IIf(IsDBNull(dsDataGrid.Rows(0)("Ou_Code")), "", dsDataGrid.Rows(0)("Ou_Code"))
                 CustCode = IIf(IsDBNull(dsDataGrid.Rows(0)("Cn_Code")), "", dsDataGrid.Rows(0)("Cn_Code"))
                 Patno = IIf(IsDBNull(dsDataGrid.Rows(0)("Pt_No")), "", dsDataGrid.Rows(0)("Pt_No"))
                 PatName = IIf(IsDBNull(dsDataGrid.Rows(0)("Ptc_Name")), "", dsDataGrid.Rows(0)("Ptc_Name"))
-                ReceiptNo = IIf(IsDBNull(dsDataGrid.Rows(0)("Bm_No")), "", dsDataGrid.Rows(0)("Bm_No"))
+                BillNo = IIf(IsDBNull(dsDataGrid.Rows(0)("Bm_No")), "", dsDataGrid.Rows(0)("Bm_No"))
                 If IsDBNull(dsDataGrid.Rows(0)("Bmd_Date")) = False Then
                     invDate = CDate(dsDataGrid.Rows(0)("Bmd_Date"))
                 Else
@@ -339,7 +339,7 @@ Partial Class Insurance_BillSettlement
             bllDto.PatientName = PatName
             bllDto.BillDate = invDate
             bllDto.claimstatus = claimstatus
-            bllDto.ReciepNo = ReceiptNo
+            bllDto.ReciepNo = BillNo
 
             Dim result As Object
             result = InsuranceBLL.UpdateBillFinalDetails(bllDto, "A")

@@ -313,7 +313,7 @@ Partial Class Insurance_BillSettlement
         ' Paid amount less the extra amount, e.g. 350 paid with 50 extra gives 300.
         dAmt = Val(txtPaidAmt.Text) - Val(txtExtraAmt.InnerText)
 
-        [Decimal] = objLogin.FormatDecimal(erstring)
+        [Decimal] = objDbFunctions.FormatDecimal(erstring)
 
         ' A non-empty erstring means the decimal format could not be read, so the page goes to the
         ' error form.

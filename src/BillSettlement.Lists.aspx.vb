@@ -63,7 +63,7 @@ Partial Class Insurance_BillSettlement
                 Dim bill As String
                 Dim Remark As String
                 Dim ClaimID As String
-                Dim BilAmt As Double
+                Dim PaidAmt As Double
                 Dim PndAmt As Double
                 Dim ExtraAmt As Double
                 Dim Modules As String
@@ -71,7 +71,7 @@ Partial Class Insurance_BillSettlement
                 bill = IIf(IsDBNull(ds.Rows(i).Item("Billno")), "", ds.Rows(i).Item("Billno"))
                 Remark = IIf(IsDBNull(ds.Rows(i).Item("Rcc_Remarks")), "", ds.Rows(i).Item("Rcc_Remarks"))
                 ClaimID = IIf(IsDBNull(ds.Rows(i).Item("Rcc_Claimno")), "", ds.Rows(i).Item("Rcc_Claimno"))
-                BilAmt = IIf(IsDBNull(ds.Rows(i).Item("Rcn_Amount")), 0, ds.Rows(i).Item("Rcn_Amount"))
+                PaidAmt = IIf(IsDBNull(ds.Rows(i).Item("Rcn_Amount")), 0, ds.Rows(i).Item("Rcn_Amount"))
                 PndAmt = IIf(IsDBNull(ds.Rows(i).Item("Rcn_Pendamt")), 0, ds.Rows(i).Item("Rcn_Pendamt"))
                 ExtraAmt = IIf(IsDBNull(ds.Rows(i).Item("Rcn_Extamt")), 0, ds.Rows(i).Item("Rcn_Extamt"))
                 ' A null Modules value becomes "0", which matches none of the codes below and is
@@ -96,7 +96,7 @@ Partial Class Insurance_BillSettlement
                 End If
                 ' Every amount uses hdnDecimal.Value as its format string, so all three columns
                 ' share the same number of decimals.
-                dtView.Rows.Add(Slno, Modules, bill, billDate, Format(BilAmt, hdnDecimal.Value), Format(PndAmt, hdnDecimal.Value), _
+                dtView.Rows.Add(Slno, Modules, bill, billDate, Format(PaidAmt, hdnDecimal.Value), Format(PndAmt, hdnDecimal.Value), _
                                 Format(ExtraAmt, hdnDecimal.Value), ClaimID, Remark)
 
             Next
@@ -230,29 +230,29 @@ Partial Class Insurance_BillSettlement
             RunScript("ShowError('Warning','Customer against receipt not found');", False)
             Return
         End If
-        Dim dtMutipleInv As DataTable
-        dtMutipleInv = InsuranceBLL.CheckMultipleInvoice("", BilNo, cuCode)
+        Dim dtMultipleInv As DataTable
+        dtMultipleInv = InsuranceBLL.CheckMultipleInvoice("", BilNo, cuCode)
         ' A one-argument Response.Redirect ends the request, so nothing below runs once erstring
         ' holds an error.
         If erstring <> "" Then
             erstring = Server.UrlEncode(erstring)
             Response.Redirect("ErrorForm.aspx?ViewString=" & erstring)
         End If
-        If dtMutipleInv.Rows.Count > 0 Then
+        If dtMultipleInv.Rows.Count > 0 Then
 
             ' With a single match, InvCnt becomes 1 only when that row's Credit is above zero, and
             ' hidModule then takes its Type. A null or zero credit leaves InvCnt at 0, which ends
             ' in "No such invoice found" further down.
-            If dtMutipleInv.Rows.Count = 1 Then
+            If dtMultipleInv.Rows.Count = 1 Then
                 Dim credit As Double
-                Dim fag As Boolean = False
+                Dim found As Boolean = False
                 Dim modType As String
-                For r As Integer = 0 To dtMutipleInv.Rows.Count - 1
-                    credit = IIf(IsDBNull(dtMutipleInv.Rows(r).Item("Credit")), 0, dtMutipleInv.Rows(r).Item("Credit"))
-                    modType = IIf(IsDBNull(dtMutipleInv.Rows(r).Item("Type")), "", dtMutipleInv.Rows(r).Item("Type"))
+                For r As Integer = 0 To dtMultipleInv.Rows.Count - 1
+                    credit = IIf(IsDBNull(dtMultipleInv.Rows(r).Item("Credit")), 0, dtMultipleInv.Rows(r).Item("Credit"))
+                    modType = IIf(IsDBNull(dtMultipleInv.Rows(r).Item("Type")), "", dtMultipleInv.Rows(r).Item("Type"))
                     If credit > 0 Then
                         InvCnt = InvCnt + 1
-                        If fag = True Then
+                        If found = True Then
                             ClearListInvoiceData()
                             divListInvoice.Visible = True
                             divSearchInvoice.Visible = False
@@ -261,7 +261,7 @@ Partial Class Insurance_BillSettlement
                             BindInvoiceDetailsGrid(MdlName, BilNo)
                             Exit Sub
                         Else
-                            fag = True
+                            found = True
                             hidModule.Value = modType
                         End If
                     End If
@@ -270,7 +270,7 @@ Partial Class Insurance_BillSettlement
                 ' With several matches, the search dialog opens with the invoice number filled in,
                 ' and a client-side click runs the search so the user can pick a row. InvCnt is
                 ' nonzero here, so CheckInvoiceEntry also runs below.
-                InvCnt = dtMutipleInv.Rows.Count
+                InvCnt = dtMultipleInv.Rows.Count
                 LoadDialogData()
                 txtSIInvNo.Focus()
                 txtSIInvNo.Value = BilNo
@@ -343,17 +343,17 @@ Partial Class Insurance_BillSettlement
         Dim Balance As Double
         Dim cnt As Integer
         Dim dr As DataRow
-        Dim InsuComp As String
+        Dim bmNo As String
         Dim bilDate As String
         Dim billSlno As String
         Dim billFrom As String
         Dim insuName As String
-        Dim cusName As String
+        Dim ptName As String
         Dim lockStatus As Integer
 
         dtInvoiceDTL = InsuranceBLL.InvoiceDetailsGrid(billNo, cuCode)
         Dim DecStr As String
-        DecStr = objLogin.FormatDecimal(erstring)
+        DecStr = objDbFunctions.FormatDecimal(erstring)
         If erstring <> "" Then
             erstring = Server.UrlEncode(erstring)
             Response.Redirect("ErrorForm.aspx?ViewString=" & erstring)
@@ -366,7 +366,7 @@ Partial Class Insurance_BillSettlement
         For cnt = 1 To dtInvoiceDTL.Rows.Count
             dr = dtInvoiceDTL.Rows(cnt - 1)
             dr.BeginEdit()
-            InsuComp = IIf(IsDBNull(dtInvoiceDTL.Rows(cnt - 1).Item("Bm_No")), "", dtInvoiceDTL.Rows(cnt - 1).Item("Bm_No"))
+            bmNo = IIf(IsDBNull(dtInvoiceDTL.Rows(cnt - 1).Item("Bm_No")), "", dtInvoiceDTL.Rows(cnt - 1).Item("Bm_No"))
             billSlno = IIf(IsDBNull(dtInvoiceDTL.Rows(cnt - 1).Item("Bmc_Slno")), "", dtInvoiceDTL.Rows(cnt - 1).Item("Bmc_Slno"))
             If Not IsDBNull(dtInvoiceDTL.Rows(cnt - 1).Item("Bmd_Date")) Then
                 bilDate = Format(dtInvoiceDTL.Rows(cnt - 1).Item("Bmd_Date"), "dd/MM/yyyy")
@@ -374,27 +374,27 @@ Partial Class Insurance_BillSettlement
                 bilDate = ""
             End If
             insuName = IIf(IsDBNull(dtInvoiceDTL.Rows(cnt - 1).Item("Insurance")), "", dtInvoiceDTL.Rows(cnt - 1).Item("Insurance"))
-            cusName = IIf(IsDBNull(dtInvoiceDTL.Rows(cnt - 1).Item("Ptc_Name")), "", dtInvoiceDTL.Rows(cnt - 1).Item("Ptc_Name"))
+            ptName = IIf(IsDBNull(dtInvoiceDTL.Rows(cnt - 1).Item("Ptc_Name")), "", dtInvoiceDTL.Rows(cnt - 1).Item("Ptc_Name"))
             Balance = IIf(IsDBNull(dtInvoiceDTL.Rows(cnt - 1).Item("Balance")), 0, dtInvoiceDTL.Rows(cnt - 1).Item("Balance"))
-            Dim hidType As String
-            hidType = IIf(IsDBNull(dtInvoiceDTL.Rows(cnt - 1).Item("Type")), "", dtInvoiceDTL.Rows(cnt - 1).Item("Type"))
+            Dim billType As String
+            billType = IIf(IsDBNull(dtInvoiceDTL.Rows(cnt - 1).Item("Type")), "", dtInvoiceDTL.Rows(cnt - 1).Item("Type"))
             ' This maps display types back to module codes, the reverse of the mapping in
             ' BindSettlementViewGrid. billFrom is declared outside the loop, so an unmatched Type
             ' keeps the previous row's code, or Nothing on the first row.
-            If hidType = "Receipt" Then
+            If billType = "Receipt" Then
                 billFrom = "OPR"
-            ElseIf hidType = "Op" Then
+            ElseIf billType = "Op" Then
                 billFrom = "OPC"
-            ElseIf hidType = "Ip" Then
+            ElseIf billType = "Ip" Then
                 billFrom = "IPC"
-            ElseIf hidType = "Billing" Then
+            ElseIf billType = "Billing" Then
                 billFrom = "BIL"
-            ElseIf hidType = "Pharmacy" Then
+            ElseIf billType = "Pharmacy" Then
                 billFrom = "PBL"
             End If
             Dim data As String
             Dim dtBckup As New DataTable
-            dtBckup = InsuranceBLL.BackupReceiptDetails(billFrom, InsuComp, "S")
+            dtBckup = InsuranceBLL.BackupReceiptDetails(billFrom, bmNo, "S")
             ' TypeOf ... Is DataTable is False for Nothing. In that case lockStatus keeps the
             ' previous row's value, because it is declared outside the loop.
             If TypeOf (dtBckup) Is DataTable Then
@@ -404,9 +404,9 @@ Partial Class Insurance_BillSettlement
             ' Data holds eight "~"-separated fields in a fixed order: number, date, insurance,
             ' balance, patient, module code, serial, lock count. A "~" inside any name shifts
             ' every later field.
-            data = InsuComp & "~" & bilDate & "~" & insuName & "~" & Format(Balance, DecStr) & "~" & cusName & "~" & billFrom & "~" & billSlno & "~" & lockStatus
+            data = bmNo & "~" & bilDate & "~" & insuName & "~" & Format(Balance, DecStr) & "~" & ptName & "~" & billFrom & "~" & billSlno & "~" & lockStatus
 
-            dr("Bm_No") = InsuComp
+            dr("Bm_No") = bmNo
             dr("Data") = data
             dr("LockStatus") = lockStatus
             dr.EndEdit()

@@ -119,7 +119,7 @@ Partial Class Insurance_BillSettlement
     End Sub
     Protected Sub hdnPaidButn_ServerClick(ByVal sender As Object, ByVal e As EventArgs) Handles hdnPaidButn.ServerClick
         Dim paidAmt As Double
-        Dim formatString As String = objLogin.FormatDecimal(erstring)
+        Dim formatString As String = objDbFunctions.FormatDecimal(erstring)
         ' The selected bill date and company are shown before any check, so they stay visible even
         ' when a check exits.
         txtInvocieDate.InnerText = hdnSelBillDate.Value
@@ -226,18 +226,18 @@ Partial Class Insurance_BillSettlement
 
                 ' Date, patient and company are captured before the checks and written back at the
                 ' end. This keeps them on screen after the recalculation.
-                Dim InvoiceDate_ As String
-                Dim PatientName_ As String
-                Dim InsuranceName_ As String
-                Dim CreditAmount_ As Double
-                Dim PaidAmount_ As Double
-                Dim BillRemaining_ As Double
-                InvoiceDate_ = txtInvocieDate.InnerText
-                PatientName_ = txtPatName.Text
-                InsuranceName_ = txtInsurComap.InnerText
-                PaidAmount_ = Val(hdnPaidAmount.Value)
-                CreditAmount_ = Val(hdnCredit.Value)
-                BillRemaining_ = Val(txtBalanceAmt.Text)
+                Dim InvoiceDate As String
+                Dim PatientName As String
+                Dim InsuranceName As String
+                Dim CreditAmount As Double
+                Dim PaidAmount As Double
+                Dim BillRemaining As Double
+                InvoiceDate = txtInvocieDate.InnerText
+                PatientName = txtPatName.Text
+                InsuranceName = txtInsurComap.InnerText
+                PaidAmount = Val(hdnPaidAmount.Value)
+                CreditAmount = Val(hdnCredit.Value)
+                BillRemaining = Val(txtBalanceAmt.Text)
                 upControl = Page.FindControl("UpdatePanel1")
                 If txtRecNo.Text = "" Then
                     txtRecNo.Focus()
@@ -265,7 +265,7 @@ Partial Class Insurance_BillSettlement
                 End If
                 ' A blank or non-numeric paid amount also lands here, because Val returns 0 for
                 ' it.
-                If PaidAmount_ = 0 Then
+                If PaidAmount = 0 Then
 
                     txtPaidAmt.Focus()
                     RunScript("ShowError('Warning','Enter paid amount');", False)
@@ -274,20 +274,20 @@ Partial Class Insurance_BillSettlement
                 End If
                 ' Commas are stripped so amounts written here have no thousands separators. Val
                 ' stops at the first comma, so "1,000.00" would read back as 1.
-                formatString = objLogin.FormatDecimal(erstring)
+                formatString = objDbFunctions.FormatDecimal(erstring)
                 formatString = Replace(formatString, ",", "")
 
-                If PaidAmount_ > CreditAmount_ Then
-                    txtExtraAmt.InnerText = Format(PaidAmount_ - CreditAmount_, formatString)
+                If PaidAmount > CreditAmount Then
+                    txtExtraAmt.InnerText = Format(PaidAmount - CreditAmount, formatString)
                     txtRejctionAmt.InnerText = Format(0, formatString)
                     txtBalance.InnerText = Format(0, formatString)
 
-                ElseIf PaidAmount_ < CreditAmount_ Then
-                    txtBalance.InnerText = Format(CreditAmount_ - PaidAmount_, formatString)
-                    txtRejctionAmt.InnerText = Format(CreditAmount_ - PaidAmount_, formatString)
+                ElseIf PaidAmount < CreditAmount Then
+                    txtBalance.InnerText = Format(CreditAmount - PaidAmount, formatString)
+                    txtRejctionAmt.InnerText = Format(CreditAmount - PaidAmount, formatString)
                     txtExtraAmt.InnerText = Format(0, formatString)
 
-                ElseIf PaidAmount_ = CreditAmount_ Then
+                ElseIf PaidAmount = CreditAmount Then
 
                     txtBalance.InnerText = Format(0, formatString)
                     txtRejctionAmt.InnerText = Format(0, formatString)
@@ -307,9 +307,9 @@ Partial Class Insurance_BillSettlement
                 ' copied from the hidden field here.
                 txtCredit.InnerText = hdnCredit.Value
 
-                txtInvocieDate.InnerText = InvoiceDate_
-                txtInsurComap.InnerText = InsuranceName_
-                txtPatName.Text = PatientName_
+                txtInvocieDate.InnerText = InvoiceDate
+                txtInsurComap.InnerText = InsuranceName
+                txtPatName.Text = PatientName
             End If
 
         End If

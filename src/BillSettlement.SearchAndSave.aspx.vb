@@ -13,8 +13,8 @@ Partial Class Insurance_BillSettlement
     Protected Sub btnSISearch_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSISearch.Click
         hidModule.Value = ""
         Dim dr As DataRow
-        Dim sInsName, strCreditInfo, smod As String
-        Dim slocCode, sTariffType As String
+        Dim sInsName, strBillDate, smod As String
+        Dim sBillSlno, sBillType As String
         Dim BalAmt As Double
         Dim Lockcount As Integer
 
@@ -77,9 +77,9 @@ Partial Class Insurance_BillSettlement
             Else
                 sCompCode = InsuranceBLL.GetCustomerSettlement(hidRccSlno.Value, "F")
             End If
-            Dim obj As New PatientBLL
+            Dim objPatientBLL As New PatientBLL
             If txtSIPtNo.Value <> "" Then
-                Dim sPtNoBl As String = obj.PatientNumberConvert(txtSIPtNo.Value)
+                Dim sPtNoBl As String = objPatientBLL.PatientNumberConvert(txtSIPtNo.Value)
                 txtSIPtNo.Value = sPtNoBl
             End If
             If sCompCode.Length > 0 Then
@@ -98,7 +98,7 @@ Partial Class Insurance_BillSettlement
 
             tempData = dsDataGrid
             Dim count, row As Integer
-            Dim INum1 As String
+            Dim sBillNo As String
             count = tempData.Rows.Count
             row = 1
             tempData.Columns.Add("NBm_No")
@@ -107,35 +107,35 @@ Partial Class Insurance_BillSettlement
                 dr = tempData.Rows(row - 1)
                 dr.BeginEdit()
 
-                INum1 = IIf(IsDBNull(tempData.Rows(row - 1)("Bm_No")), "", tempData.Rows(row - 1)("Bm_No"))
-                slocCode = IIf(IsDBNull(tempData.Rows(row - 1)("Bmc_Slno")), "", tempData.Rows(row - 1)("Bmc_Slno"))
+                sBillNo = IIf(IsDBNull(tempData.Rows(row - 1)("Bm_No")), "", tempData.Rows(row - 1)("Bm_No"))
+                sBillSlno = IIf(IsDBNull(tempData.Rows(row - 1)("Bmc_Slno")), "", tempData.Rows(row - 1)("Bmc_Slno"))
                 If IsDBNull(tempData.Rows(row - 1)("Bmd_Date")) = False Then
-                    strCreditInfo = Format(tempData.Rows(row - 1)("Bmd_Date"), "dd/MM/yyyy")
+                    strBillDate = Format(tempData.Rows(row - 1)("Bmd_Date"), "dd/MM/yyyy")
                 Else
-                    strCreditInfo = ""
+                    strBillDate = ""
                 End If
                 sInsName = IIf(IsDBNull(tempData.Rows(row - 1)("Insurance")) = True, "", tempData.Rows(row - 1)("Insurance"))
                 ptName = IIf(IsDBNull(tempData.Rows(row - 1)("Ptc_Name")) = True, "", tempData.Rows(row - 1)("Ptc_Name"))
                 BalAmt = IIf(IsDBNull(tempData.Rows(row - 1)("Balance")) = True, 0, tempData.Rows(row - 1)("Balance"))
-                sTariffType = IIf(IsDBNull(tempData.Rows(row - 1)("Type")) = True, "", tempData.Rows(row - 1)("Type"))
-                If sTariffType = "Receipt" Then
+                sBillType = IIf(IsDBNull(tempData.Rows(row - 1)("Type")) = True, "", tempData.Rows(row - 1)("Type"))
+                If sBillType = "Receipt" Then
                     smod = "OPR"
-                ElseIf sTariffType = "Op" Then
+                ElseIf sBillType = "Op" Then
                     smod = "OPC"
-                ElseIf sTariffType = "Ip" Then
+                ElseIf sBillType = "Ip" Then
                     smod = "IPC"
-                ElseIf sTariffType = "Billing" Then
+                ElseIf sBillType = "Billing" Then
                     smod = "BIL"
-                ElseIf sTariffType = "Pharmacy" Then
+                ElseIf sBillType = "Pharmacy" Then
                     smod = "PBL"
                 End If
                 Dim dtBackup As New DataTable
-                dtBackup = InsuranceBLL.BackupReceiptDetails(smod, slocCode, "S")
+                dtBackup = InsuranceBLL.BackupReceiptDetails(smod, sBillSlno, "S")
                 Lockcount = 0
                 If dtBackup.Rows.Count > 0 Then
                     Lockcount = Val(IIf(IsDBNull(dtBackup.Rows(0)("LockCount")), 0, dtBackup.Rows(0)("LockCount")))
                 End If
-                dr("NBm_No") = INum1
+                dr("NBm_No") = sBillNo
                 dr("NLockStatus") = Lockcount
                 dr.EndEdit()
                 row = row + 1
@@ -221,11 +221,11 @@ Partial Class Insurance_BillSettlement
         Dim BmDate As Date
         Dim Slno As String
         Dim BalAmt As Double
-        Dim ExpAmt As Double
+        Dim ExtraAmt As Double
         Dim billSlno As String
         Dim RejAmt As Double
         Dim ClaimStatus, strMarking As String
-        Dim dParam As Boolean
+        Dim canSave As Boolean
         Dim ReceiptNO As String
         Dim ReceiptDt As Date
         Dim row As Integer
@@ -238,8 +238,8 @@ Partial Class Insurance_BillSettlement
         ElseIf hidAction.Value = "A" Then
             AddOnSave()
         Else
-            dParam = CheckOnSave()
-            If dParam = False Then
+            canSave = CheckOnSave()
+            If canSave = False Then
                 Exit Sub
             End If
             strMarking = ""
@@ -302,43 +302,43 @@ Partial Class Insurance_BillSettlement
 
             Dim Date1 As DateTime
             Date1 = DateTime.Now
-            ExpAmt = Val(txtExtraAmt.InnerText)
+            ExtraAmt = Val(txtExtraAmt.InnerText)
             RejAmt = Val(txtRejctionAmt.InnerText)
-            Dim ReceiptbilllDetails As New ReceiptBillDetailsDto
-            ReceiptbilllDetails.BillDate = BmDate
-            ReceiptbilllDetails.BillNo = BmNo
-            ReceiptbilllDetails.BillSLNO = billSlno
-            ReceiptbilllDetails.CancelStatus = "N"
-            ReceiptbilllDetails.ClaimNo = txtInsuClaimId.Value
-            ReceiptbilllDetails.CounterCode = sCnCode
-            ReceiptbilllDetails.Discount = 0.0
-            ReceiptbilllDetails.Editdate = Date1
-            ReceiptbilllDetails.EnterDate = Date1
-            ReceiptbilllDetails.ExtraAmount = ExpAmt
-            ReceiptbilllDetails.paidamt = Val(txtPaidAmt.Text)
-            ReceiptbilllDetails.Modules = hidModule.Value
-            ReceiptbilllDetails.MultiHospitalCode = ""
-            ReceiptbilllDetails.NetAmount = Val(txtPaidAmt.Text) - Val(txtExtraAmt.InnerText)
-            ReceiptbilllDetails.Order = row
-            ReceiptbilllDetails.Oucode = sOuCode
-            ReceiptbilllDetails.PatientName = sPtName
-            ReceiptbilllDetails.PatientNo = sPtNo
-            ReceiptbilllDetails.ReciepNo = ReceiptNO
-            ReceiptbilllDetails.RecieptDate = ReceiptDt
-            ReceiptbilllDetails.RecieptSlno = Slno
-            ReceiptbilllDetails.RejectedAmount = RejAmt
-            ReceiptbilllDetails.Remarks = txtRemarks.Text
-            ReceiptbilllDetails.WriteOff = 0
-            ReceiptbilllDetails.UserCode = Session("uId")
-            ReceiptbilllDetails.TDSAmount = 0
-            ReceiptbilllDetails.IPNo = ""
-            ReceiptbilllDetails.claimstatus = ClaimStatus
-            ReceiptbilllDetails.rejreason = txtRejctionDescr.InnerText
-            ReceiptbilllDetails.rejcatCode = txtRejctioncat.Text
-            ReceiptbilllDetails.modeFrom = "BS"
-            ReceiptbilllDetails.strmarking = strMarking
-            ReceiptbilllDetails.invBalanamt = Val(txtBalance.InnerText)
-            Dim objResult As Object = InsuranceBLL.InsertRecieptBillDetails(ReceiptbilllDetails)
+            Dim ReceiptBillDetails As New ReceiptBillDetailsDto
+            ReceiptBillDetails.BillDate = BmDate
+            ReceiptBillDetails.BillNo = BmNo
+            ReceiptBillDetails.BillSLNO = billSlno
+            ReceiptBillDetails.CancelStatus = "N"
+            ReceiptBillDetails.ClaimNo = txtInsuClaimId.Value
+            ReceiptBillDetails.CounterCode = sCnCode
+            ReceiptBillDetails.Discount = 0.0
+            ReceiptBillDetails.Editdate = Date1
+            ReceiptBillDetails.EnterDate = Date1
+            ReceiptBillDetails.ExtraAmount = ExtraAmt
+            ReceiptBillDetails.paidamt = Val(txtPaidAmt.Text)
+            ReceiptBillDetails.Modules = hidModule.Value
+            ReceiptBillDetails.MultiHospitalCode = ""
+            ReceiptBillDetails.NetAmount = Val(txtPaidAmt.Text) - Val(txtExtraAmt.InnerText)
+            ReceiptBillDetails.Order = row
+            ReceiptBillDetails.Oucode = sOuCode
+            ReceiptBillDetails.PatientName = sPtName
+            ReceiptBillDetails.PatientNo = sPtNo
+            ReceiptBillDetails.ReciepNo = ReceiptNO
+            ReceiptBillDetails.RecieptDate = ReceiptDt
+            ReceiptBillDetails.RecieptSlno = Slno
+            ReceiptBillDetails.RejectedAmount = RejAmt
+            ReceiptBillDetails.Remarks = txtRemarks.Text
+            ReceiptBillDetails.WriteOff = 0
+            ReceiptBillDetails.UserCode = Session("uId")
+            ReceiptBillDetails.TDSAmount = 0
+            ReceiptBillDetails.IPNo = ""
+            ReceiptBillDetails.claimstatus = ClaimStatus
+            ReceiptBillDetails.rejreason = txtRejctionDescr.InnerText
+            ReceiptBillDetails.rejcatCode = txtRejctioncat.Text
+            ReceiptBillDetails.modeFrom = "BS"
+            ReceiptBillDetails.strmarking = strMarking
+            ReceiptBillDetails.invBalanamt = Val(txtBalance.InnerText)
+            Dim objResult As Object = InsuranceBLL.InsertRecieptBillDetails(ReceiptBillDetails)
             If TypeOf objResult Is Double Then
                 BalAmt = objResult
             Else

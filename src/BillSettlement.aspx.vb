@@ -170,7 +170,7 @@ Partial Class Insurance_BillSettlement
     Dim _genFunc As New GenFunction
 
     Dim erstring As String
-    Dim objLogin As New ClassDbFunctions
+    Dim objDbFunctions As New ClassDbFunctions
     ''' <summary>
     ''' A single As clause applies to every name in the list, so all four are String, and each
     ''' starts as Nothing.
