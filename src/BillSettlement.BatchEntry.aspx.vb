@@ -6,15 +6,14 @@ Imports System.Web
 Partial Public Class Insurance_BillSettlement
     Inherits System.Web.UI.Page
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim _Session As New GenFunction
-        _Session.CheckSession()
+        _genFun.CheckSession()
         If Page.IsPostBack = False Then
             Dim objCriteria As Criteria
             Dim HospitalDto As New HospitalDto
             Dim objHospitalBLL As New HospitalBLL()
             objCriteria = New Criteria()
             HospitalDto = objHospitalBLL.Retrieve(objCriteria).ElementAtOrDefault(0)
-            hfDecimalCount.Value = Convert.ToDecimal(HospitalDto.HospitalDecimal)
+            hfDecimalCount.Value = HospitalDto.HospitalDecimal
             hdnDecimal.Value = InsuranceBLL.FormatDecimal()
             ClearViewInvoice()
             divListInvoice.Visible = False
@@ -72,7 +71,7 @@ Partial Public Class Insurance_BillSettlement
             divMarking.Visible = False
             imgViewrej.Enabled = False
         Else
-            _Session.CheckSession()
+            _genFun.CheckSession()
             divRejection.Visible = False
             RunScript("$('#divSearchInvoice').hide();", True)
             RunScript("$('#divdialogoverlay').hide();", True)
@@ -295,7 +294,7 @@ Partial Public Class Insurance_BillSettlement
         hidFocusElement.Value = "txtInvNo"
     End Sub
     Public Function setalert(ByVal msg As String) As Boolean
-        _genFunc.RunScript(Me, "ShowError('Warning','" & msg & "')", True)
+        _genFun.RunScript(Me, "ShowError('Warning','" & msg & "')", True)
         Return (True)
     End Function
     Private Sub RunScript(ByVal Script As String, Optional ByVal addScriptTag As Boolean = False)

@@ -412,8 +412,6 @@ Partial Class Insurance_BillSettlement
                 RunScript("ShowError('Warning','" & HttpUtility.JavaScriptStringEncode(result) & "')", False)
                 Exit Sub
             ElseIf TypeOf (result) Is Boolean Then
-                Dim val As Boolean
-                val = CBool(result)
                 RunScript("ShowError('Info','Data updated succesfully')", False)
                 btnSave.Enabled = False
                 RunScript("$('#btnSave').attr('disabled','disabled');", False)

@@ -50,15 +50,13 @@ Partial Class Insurance_BillSettlement
         End If
         Dim tb As New DataTable
         tb = InsuranceBLL.BatchDetails(hidRccSlno.Value, "Sa")
-        Dim [Decimal] As String
-        [Decimal] = hdnDecimal.Value
         ' With no batch row the receipt is treated as having nothing left to settle and is
         ' cleared.
         If tb.Rows.Count > 0 Then
-            txtBalanceAmt.Text = Format(Val(IIf(IsDBNull(tb.Rows(0)("Balance")), 0, tb.Rows(0)("Balance"))), [Decimal])
+            txtBalanceAmt.Text = Format(Val(IIf(IsDBNull(tb.Rows(0)("Balance")), 0, tb.Rows(0)("Balance"))), hdnDecimal.Value)
 
         Else
-            txtBalanceAmt.Text = Format(0, [Decimal])
+            txtBalanceAmt.Text = Format(0, hdnDecimal.Value)
             txtRecNo.Text = ""
             txtRecNo.Focus()
             Call RunScript("ShowError('Warning','Balance total found zero');", False)

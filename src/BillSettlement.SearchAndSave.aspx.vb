@@ -62,14 +62,10 @@ Partial Class Insurance_BillSettlement
             dToDate = Date.MinValue
 
             If txtSIFrom.Value <> "" Then
-                Dim strFromDate As String = Format(Date.Now, "dd/MM/yyyy")
-                strFromDate = txtSIFrom.Value
-                _genFun.ConvertToDate(strFromDate, dFromDate, "dd/MM/yyyy")
+                _genFun.ConvertToDate(txtSIFrom.Value, dFromDate, "dd/MM/yyyy")
             End If
             If txtSITo.Value <> "" Then
-                Dim strToDate As String = Format(Date.Now, "dd/MM/yyyy")
-                strToDate = txtSITo.Value
-                _genFun.ConvertToDate(strToDate, dToDate, "dd/MM/yyyy")
+                _genFun.ConvertToDate(txtSITo.Value, dToDate, "dd/MM/yyyy")
             End If
             Dim sCompCode As String
             If hidAction.Value <> "" Then
@@ -79,8 +75,7 @@ Partial Class Insurance_BillSettlement
             End If
             Dim objPatientBLL As New PatientBLL
             If txtSIPtNo.Value <> "" Then
-                Dim sPtNoBl As String = objPatientBLL.PatientNumberConvert(txtSIPtNo.Value)
-                txtSIPtNo.Value = sPtNoBl
+                txtSIPtNo.Value = objPatientBLL.PatientNumberConvert(txtSIPtNo.Value)
             End If
             If sCompCode.Length > 0 Then
                 If txtSIInvNo.Value <> "" Then
@@ -242,10 +237,7 @@ Partial Class Insurance_BillSettlement
             If canSave = False Then
                 Exit Sub
             End If
-            strMarking = ""
-            Dim objVal1 As Object
-            objVal1 = InsuranceBLL.CheckProcedureMarking()
-            strMarking = objVal1
+            strMarking = InsuranceBLL.CheckProcedureMarking()
 
             Dim sCustCode As String
 
@@ -383,7 +375,6 @@ Partial Class Insurance_BillSettlement
     Public Function CheckOnSave() As Boolean
         Dim dt, mdt As DataTable
         Dim BalAmt As Double
-        Dim bReturn As Boolean = False
 
         If hidAction.Value = "" Then
             If hidFinish.Value = "Y" Then
@@ -503,8 +494,7 @@ Partial Class Insurance_BillSettlement
             End If
         End If
 
-        bReturn = True
-        Return bReturn
+        Return True
     End Function
 #End Region
 End Class

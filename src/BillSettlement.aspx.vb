@@ -167,7 +167,6 @@ Partial Class Insurance_BillSettlement
     ''' </summary>
     Dim InsuranceBLL As New Cylaza.Mediware.CAS.Domain.InsuranceBLL
     Dim upControl As UpdatePanel
-    Dim _genFunc As New GenFunction
 
     Dim erstring As String
     Dim objDbFunctions As New ClassDbFunctions
